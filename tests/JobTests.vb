@@ -25,4 +25,32 @@ Public Class JobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub StartOpensForm1AndEndeEndsTheProgram()
+        Dim start As New ProcessStartInfo("mono", """" & GetType(Form1).Assembly.Location & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using program As Process = Process.Start(start)
+            Dim ende As String = ""
+            For tries As Integer = 1 To 120
+                ende = Xdotool("search --name ^Ende$")
+                If ende <> "" Then Exit For
+                Threading.Thread.Sleep(500)
+            Next
+            Assert.NotEqual("", ende)
+            Xdotool("mousemove --window " & ende & " 10 10 click 1")
+            Assert.True(program.WaitForExit(60000))
+            Assert.Equal(0, program.ExitCode)
+        End Using
+    End Sub
+
+    ' Runs xdotool on the test's display and returns the first line it prints.
+    Private Shared Function Xdotool(arguments As String) As String
+        Dim start As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using tool As Process = Process.Start(start)
+            Dim output As String = tool.StandardOutput.ReadToEnd()
+            tool.WaitForExit()
+            Return output.Split({vbLf}, StringSplitOptions.None)(0).Trim()
+        End Using
+    End Function
+
 End Class
