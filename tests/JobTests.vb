@@ -27,12 +27,12 @@ Public Class JobTests
 
     <Fact>
     Public Sub StartOpensForm1AndEndeEndsTheProgram()
-        Dim start As New ProcessStartInfo("mono", """" & GetType(Form1).Assembly.Location & """") With {.UseShellExecute = False}
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Listview.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         Using program As Process = Process.Start(start)
             Dim ende As String = ""
             For tries As Integer = 1 To 120
-                ende = Xdotool("search --name ^Ende$")
+                ende = Xdotool("search --onlyvisible --name ^Ende$")
                 If ende <> "" Then Exit For
                 Threading.Thread.Sleep(500)
             Next
@@ -41,6 +41,29 @@ Public Class JobTests
             Assert.True(program.WaitForExit(60000))
             Assert.Equal(0, program.ExitCode)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub CodeShowsListviewRtfFromCurdirInForm2()
+        Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "listview.rtf")))
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "listview.rtf"), "Public Class Probe" & vbLf & "' Überschrift" & vbLf & "End Class")
+        Try
+            Using form As New Form1()
+                form.Show()
+                curdir = folder
+                form.CodeErscheinung.PerformClick()
+                Dim code As Form2 = Global.Listview.My.MyProject.Forms.Form2
+                Assert.True(code.Visible)
+                Assert.Equal("Code", code.Text)
+                Assert.Equal(1280, code.Location.X)
+                Assert.Equal("Public Class Probe" & vbLf & "' Überschrift" & vbLf & "End Class", code.RichTextBox2.Text)
+                code.Close()
+            End Using
+        Finally
+            Directory.Delete(folder, True)
+        End Try
     End Sub
 
     ' Runs xdotool on the test's display and returns the first line it prints.
