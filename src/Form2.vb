@@ -41,6 +41,7 @@ Public Class Form2
     Private Sub richTextBox2_LostFocus(sender As Object, e As System.EventArgs) Handles RichTextBox2.LostFocus
         ' This resets the choice so the next opening shows the whole file.
         wahl = 0
+        ' Under Mono, closing sends LostFocus to this box again; detached, the handler runs once.
         RemoveHandler RichTextBox2.LostFocus, AddressOf richTextBox2_LostFocus
         Me.Close()
     End Sub
