@@ -15,7 +15,6 @@ Public Class Form1
     ' anfang
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim saveDialog As New OpenFileDialog
         ' StartPosition is Manual in the designer, so this location is used. Form2 opens at x
         ' 1280, just right of this 1275-wide form.
         Me.Location = New Point(0, 0)
