@@ -26,7 +26,7 @@ Partial Class Form1
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
         Me.CodeErscheinung = New System.Windows.Forms.Button()
-        Me.Button = New System.Windows.Forms.Button()
+        Me.Ende = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.SuspendLayout()
@@ -55,14 +55,14 @@ Partial Class Form1
         Me.CodeErscheinung.Text = "Code"
         Me.CodeErscheinung.UseVisualStyleBackColor = True
         '
-        'Button
+        'Ende
         '
-        Me.Button.Location = New System.Drawing.Point(1133, 169)
-        Me.Button.Name = "Button"
-        Me.Button.Size = New System.Drawing.Size(130, 44)
-        Me.Button.TabIndex = 55
-        Me.Button.Text = "Ende"
-        Me.Button.UseVisualStyleBackColor = True
+        Me.Ende.Location = New System.Drawing.Point(1133, 169)
+        Me.Ende.Name = "Ende"
+        Me.Ende.Size = New System.Drawing.Size(130, 44)
+        Me.Ende.TabIndex = 55
+        Me.Ende.Text = "Ende"
+        Me.Ende.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -86,7 +86,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(1275, 225)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button)
+        Me.Controls.Add(Me.Ende)
         Me.Controls.Add(Me.CodeErscheinung)
         Me.Controls.Add(Me.Text13)
         Me.Name = "Form1"
@@ -100,7 +100,7 @@ Partial Class Form1
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents CodeErscheinung As System.Windows.Forms.Button
-    Friend WithEvents Button As System.Windows.Forms.Button
+    Friend WithEvents Ende As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
 

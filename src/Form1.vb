@@ -120,7 +120,7 @@ Public Class Form1
     'Dadurch stoppen die Programmabläufe und der Prozess endet
     'anfang
 
-    Private Sub Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button.Click
+    Private Sub Ende_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ende.Click
         End
 
     End Sub
