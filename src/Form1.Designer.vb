@@ -24,7 +24,7 @@ Partial Class Form1
     Private Sub InitializeComponent()
         Me.Text13 = New System.Windows.Forms.TextBox()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
-        Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
         Me.CodeErscheinung = New System.Windows.Forms.Button()
         Me.Ende = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -42,9 +42,9 @@ Partial Class Form1
         '
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         '
-        'OpenFileDialog
+        'OpenFileDialog2
         '
-        Me.OpenFileDialog.FileName = "OpenFileDialog2"
+        Me.OpenFileDialog2.FileName = "OpenFileDialog2"
         '
         'CodeErscheinung
         '
@@ -98,7 +98,7 @@ Partial Class Form1
     Friend WithEvents Text As System.Windows.Forms.TextBox
     Friend WithEvents Text13 As System.Windows.Forms.TextBox
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents CodeErscheinung As System.Windows.Forms.Button
     Friend WithEvents Ende As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
